@@ -82,9 +82,9 @@ Public Class update
 
             ProgressBar1.Style = ProgressBarStyle.Blocks
             detailausgabe.Focus()
-            If e.Reply.Address.ToString = "203.0.113.30" Then
+            If e.Reply.Address.Equals(IP) Then
                 Me.detailausgabe.AppendText(vbCrLf + "Verbinde mit Downloadserver 2...." + vbCrLf + "Aktualisierung läuft....")
-                DownloadFile("http://download.example/updates/Umrechner.exe")
+                DownloadFile(versionsabfrage.WertLesen("Updaten", "Download", "http://download.example/updates/Umrechner.exe", 1024))
                
             Else
                 Me.detailausgabe.AppendText(vbCrLf + "Es konnte kein Server erreicht werden....")
@@ -99,7 +99,7 @@ Public Class update
             End If
 
             If e.Reply IsNot Nothing AndAlso e.Reply.Address.ToString = "0.0.0.0" Then
-                StartPing(IPAddress.Parse("203.0.113.30"))
+                StartPing(IP)
             Else
                 Me.detailausgabe.AppendText(vbCrLf + "Es konnte kein Server erreicht werden....")
             End If
@@ -125,10 +125,9 @@ Public Class update
         Me.Show()
 
 
+        versionsabfrage.Pfad = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\Umrechner\settings.ini"
         If Not Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\Umrechner") Then
             Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\Umrechner")
-
-            versionsabfrage.Pfad = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\Umrechner\settings.ini"
 
             If File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\Umrechner\settings.ini") Then
                 If versionsabfrage.WertLesen("General", "Version", "", 1024) = Nothing Then
@@ -141,7 +140,8 @@ Public Class update
 
         End If
 
-        StartPing(IPAddress.Parse("203.0.113.30"))
+        IP = IPAddress.Parse(versionsabfrage.WertLesen("Updaten", "Server", IP.ToString, 1024))
+        StartPing(IP)
         'Buttons deaktivieren
         Me.abbrechen.Enabled = False
         startclose.Enabled = False

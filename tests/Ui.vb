@@ -1,0 +1,59 @@
+Imports System.Threading
+
+' The tests share the process's environment (XDG_CONFIG_HOME), so they run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs the program's forms on a thread of their own, so that each test gets fresh default
+''' instances, and answers their modal dialogs as a user would.
+''' </summary>
+Module Ui
+    Sub Run(body As Action)
+        Dim fehler As Exception = Nothing
+        Dim t As New Thread(Sub()
+                                Try
+                                    body()
+                                Catch ex As Exception
+                                    fehler = ex
+                                End Try
+                            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.IsBackground = True
+        t.Start()
+        If Not t.Join(60000) Then Throw New TimeoutException("UI thread still busy, a dialog was left open")
+        If fehler IsNot Nothing Then Throw New Exception("UI thread: " & fehler.Message, fehler)
+    End Sub
+
+    ''' <summary>
+    ''' Answers the next modal dialog: types the text (unless empty) into its focused box and
+    ''' presses Enter, or presses Escape for Nothing.
+    ''' </summary>
+    Sub Answer(antwort As String)
+        Dim timer As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms
+                                       If f.Modal Then
+                                           timer.Stop()
+                                           If antwort Is Nothing Then
+                                               f.CancelButton.PerformClick()
+                                           Else
+                                               If antwort <> "" Then f.ActiveControl.Text = antwort
+                                               f.AcceptButton.PerformClick()
+                                           End If
+                                           Return
+                                       End If
+                                   Next
+                               End Sub
+        timer.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Points %APPDATA% (XDG_CONFIG_HOME under Mono) at a new temporary folder and returns it.
+    ''' </summary>
+    Function NeuesAppData() As String
+        Dim ordner As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Directory.CreateDirectory(ordner)
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", ordner)
+        Return ordner
+    End Function
+End Module
