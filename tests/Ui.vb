@@ -4,23 +4,42 @@ Imports System.Threading
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Runs the program's forms on a thread of their own, so that each test gets fresh default
-''' instances, and answers their modal dialogs as a user would.
+''' Runs the program's forms on one thread, as the program does (Mono ties WinForms' posting of
+''' events to the first such thread), closes them after each test so that the next one gets fresh
+''' default instances, and answers their modal dialogs as a user would.
 ''' </summary>
 Module Ui
-    Sub Run(body As Action)
-        Dim fehler As Exception = Nothing
+    Private ReadOnly arbeit As New Concurrent.BlockingCollection(Of Action)
+    Private ReadOnly formThread As Thread = StarteThread()
+
+    Private Function StarteThread() As Thread
         Dim t As New Thread(Sub()
-                                Try
-                                    body()
-                                Catch ex As Exception
-                                    fehler = ex
-                                End Try
+                                For Each a As Action In arbeit.GetConsumingEnumerable()
+                                    a()
+                                Next
                             End Sub)
         t.SetApartmentState(ApartmentState.STA)
         t.IsBackground = True
         t.Start()
-        If Not t.Join(60000) Then Throw New TimeoutException("UI thread still busy, a dialog was left open")
+        Return t
+    End Function
+
+    Sub Run(body As Action)
+        Dim fehler As Exception = Nothing
+        Dim fertig As New ManualResetEventSlim()
+        arbeit.Add(Sub()
+                       Try
+                           body()
+                       Catch ex As Exception
+                           fehler = ex
+                       Finally
+                           For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                               f.Close()
+                           Next
+                           fertig.Set()
+                       End Try
+                   End Sub)
+        If Not fertig.Wait(60000) Then Throw New TimeoutException("UI thread still busy, a dialog was left open")
         If fehler IsNot Nothing Then Throw New Exception("UI thread: " & fehler.Message, fehler)
     End Sub
 
