@@ -32,12 +32,12 @@ Public Class INIDatei
         If Not Directory.Exists(Path.GetDirectoryName(Path.GetFullPath(Pfad))) Then Return
         Dim zeilen As New List(Of String)
         If File.Exists(Pfad) Then zeilen.AddRange(File.ReadAllLines(Pfad))
-        Dim kopf As Integer = SektionsZeile(zeilen.ToArray(), Sektion)
+        Dim kopf As Integer = SektionsZeile(zeilen, Sektion)
         If kopf < 0 Then
             zeilen.Add("[" & Sektion & "]")
             kopf = zeilen.Count - 1
         End If
-        Dim i As Integer = SchlüsselZeile(zeilen.ToArray(), kopf, Schlüssel)
+        Dim i As Integer = SchlüsselZeile(zeilen, kopf, Schlüssel)
         If i >= 0 Then
             zeilen(i) = Schlüssel & "=" & Wert
         Else
@@ -54,16 +54,16 @@ Public Class INIDatei
         File.WriteAllLines(Pfad, zeilen)
     End Sub
 
-    Private Function SektionsZeile(ByVal zeilen() As String, ByVal Sektion As String) As Integer
-        For i As Integer = 0 To zeilen.Length - 1
+    Private Function SektionsZeile(ByVal zeilen As IList(Of String), ByVal Sektion As String) As Integer
+        For i As Integer = 0 To zeilen.Count - 1
             If String.Equals(zeilen(i).Trim(), "[" & Sektion & "]", StringComparison.OrdinalIgnoreCase) Then Return i
         Next
         Return -1
     End Function
 
-    Private Function SchlüsselZeile(ByVal zeilen() As String, ByVal sektionsZeile As Integer, ByVal Schlüssel As String) As Integer
+    Private Function SchlüsselZeile(ByVal zeilen As IList(Of String), ByVal sektionsZeile As Integer, ByVal Schlüssel As String) As Integer
         If sektionsZeile < 0 Then Return -1
-        For i As Integer = sektionsZeile + 1 To zeilen.Length - 1
+        For i As Integer = sektionsZeile + 1 To zeilen.Count - 1
             If zeilen(i).TrimStart().StartsWith("[") Then Exit For
             Dim gleich As Integer = zeilen(i).IndexOf("="c)
             If gleich > 0 AndAlso String.Equals(zeilen(i).Substring(0, gleich).Trim(), Schlüssel, StringComparison.OrdinalIgnoreCase) Then Return i
