@@ -5,7 +5,8 @@ Imports System.Threading
 ''' The update window against a server that the test runs on 127.0.0.1
 ''' </summary>
 Public Class UpdateTests
-    <Fact> Public Sub Aktualisierung_LaedtUmrechnerUndMerktSichDieVersion()
+    <Theory, InlineData(True), InlineData(False)>
+    Public Sub Aktualisierung_LaedtUmrechnerUndMerktSichDieVersion_OderMeldetDenFehler(serverOk As Boolean)
         Dim settings As String = Path.Combine(Ui.NeuesAppData(), "Umrechner", "settings.ini")
         Directory.CreateDirectory(Path.GetDirectoryName(settings))
         Dim port As Integer = FreierPort()
@@ -17,7 +18,7 @@ Public Class UpdateTests
         server.Start()
         ThreadPool.QueueUserWorkItem(Sub()
                                          Dim anfrage As HttpListenerContext = server.GetContext()
-                                         anfrage.Response.OutputStream.Write(exe, 0, exe.Length)
+                                         If serverOk Then anfrage.Response.OutputStream.Write(exe, 0, exe.Length) Else anfrage.Response.StatusCode = 500
                                          anfrage.Response.Close()
                                      End Sub)
         Dim ziel As String = Path.Combine(Application.StartupPath, "Umrechner.exe")
@@ -26,17 +27,21 @@ Public Class UpdateTests
                        Dim fenster As New Updater.update()
                        fenster.Show()
                        Dim bis As Date = Date.Now.AddSeconds(30)
-                       Do Until fenster.startclose.Enabled OrElse Date.Now > bis
+                       Do Until fenster.abbrechen.Enabled OrElse Date.Now > bis
                            Application.DoEvents()
                            Thread.Sleep(20)
                        Loop
                        Assert.True(fenster.abbrechen.Enabled)
-                       Assert.True(fenster.startclose.Enabled)
-                       Assert.Contains("Die aktualisierung ist abgeschlossen.", fenster.detailausgabe.Text)
+                       Assert.Equal(serverOk, fenster.startclose.Enabled)
+                       Assert.Equal(serverOk, fenster.detailausgabe.Text.Contains("Die aktualisierung ist abgeschlossen."))
                        fenster.Close()
                    End Sub)
-            Assert.Equal(exe, File.ReadAllBytes(ziel))
             Dim ini As New Updater.INIDatei With {.Pfad = settings}
+            If Not serverOk Then
+                Assert.Equal("", ini.WertLesen("Updaten", "LastUpdate", "", 1024) & ini.WertLesen("Updaten", "wert", "", 1024))
+                Return
+            End If
+            Assert.Equal(exe, File.ReadAllBytes(ziel))
             Assert.Equal(FileVersionInfo.GetVersionInfo(ziel).ProductVersion, ini.WertLesen("General", "Version", "", 1024))
             Assert.NotEqual("", ini.WertLesen("Updaten", "LastUpdate", "", 1024))
             Assert.Equal("ja", ini.WertLesen("Updaten", "wert", "", 1024))

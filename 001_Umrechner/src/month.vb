@@ -29,7 +29,7 @@ Public Class month
         Else
             ini.WertSchreiben("General", "AutoMonat", "False")
 
-            Me.Monate.Text = " "
+            Me.Monate.Text = ""
         End If
     End Sub
 

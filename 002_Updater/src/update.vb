@@ -24,7 +24,12 @@ Public Class update
 
     Dim versionsabfrage As New INIDatei
 
-    Private Sub Downloadfile_complete(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs) 'Datei erfolgreich heruntergeladen
+    Private Sub Downloadfile_complete(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs) 'Dateiübertragung beendet
+        If e.Error IsNot Nothing Then
+            detailausgabe.AppendText(vbCrLf + "Die aktualisierung ist fehlgeschlagen: " + e.Error.Message)
+            abbrechen.Enabled = True
+            Return
+        End If
         versionsabfrage.Pfad = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\Umrechner\settings.ini"
         Dim pfad As String = Application.StartupPath + "\" + "Umrechner.exe"
         'Versionsinformationen abrufen
@@ -77,6 +82,7 @@ Public Class update
     End Sub
 
     Private Sub Ping_Completed(ByVal Sender As Object, ByVal e As PingCompletedEventArgs)
+        CType(Sender, Ping).Dispose()
         If e.Error Is Nothing AndAlso e.Reply.Status = IPStatus.Success Then
             Me.detailausgabe.AppendText(vbCrLf + "Antwort in " & e.Reply.RoundtripTime & "ms erhalten.....")
 
@@ -128,17 +134,17 @@ Public Class update
         versionsabfrage.Pfad = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\Umrechner\settings.ini"
         If Not Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\Umrechner") Then
             Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\Umrechner")
+        End If
 
-            If File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\Umrechner\settings.ini") Then
-                If versionsabfrage.WertLesen("General", "Version", "", 1024) = Nothing Then
-                    versionsabfrage.WertSchreiben("General", "Version", "1.0.0")
-                End If
-            Else
+        If File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\Umrechner\settings.ini") Then
+            If versionsabfrage.WertLesen("General", "Version", "", 1024) = Nothing Then
                 versionsabfrage.WertSchreiben("General", "Version", "1.0.0")
             End If
-
-
+        Else
+            versionsabfrage.WertSchreiben("General", "Version", "1.0.0")
         End If
+
+
 
         IP = IPAddress.Parse(versionsabfrage.WertLesen("Updaten", "Server", IP.ToString, 1024))
         StartPing(IP)
