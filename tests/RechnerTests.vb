@@ -3,7 +3,7 @@
 ''' </summary>
 Public Class RechnerTests
     Private Function Blatt(inhalt As String) As String
-        Dim datei As String = Path.GetTempFileName()
+        Dim datei As String = Path.Combine(Ui.NeuerOrdner(), "blatt.ini")
         File.WriteAllText(datei, inhalt)
         Return datei
     End Function
@@ -48,7 +48,7 @@ Public Class RechnerTests
 
     <Fact> Public Sub Speichern_NeuesBlatt_SchreibtDenGewaehltenMonat()
         Ui.Run(Sub()
-                   Dim datei As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+                   Dim datei As String = Path.Combine(Ui.NeuerOrdner(), "blatt.ini")
                    MyProject.Forms.rechner.Show()
                    Ui.Answer(datei)
                    MyProject.Forms.rechner.SpeichernToolStripMenuItem.PerformClick()

@@ -67,11 +67,20 @@ Module Ui
     End Sub
 
     ''' <summary>
+    ''' A new empty temporary folder: the file dialogs open in the last one used, and Mono's hangs
+    ''' when a press comes while it still lists a large folder such as the temporary one.
+    ''' </summary>
+    Function NeuerOrdner() As String
+        Dim ordner As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Directory.CreateDirectory(ordner)
+        Return ordner
+    End Function
+
+    ''' <summary>
     ''' Points %APPDATA% (XDG_CONFIG_HOME under Mono) at a new temporary folder and returns it.
     ''' </summary>
     Function NeuesAppData() As String
-        Dim ordner As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-        Directory.CreateDirectory(ordner)
+        Dim ordner As String = NeuerOrdner()
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", ordner)
         Return ordner
     End Function
