@@ -67,7 +67,7 @@ Module Ui
     End Sub
 
     ''' <summary>
-    ''' A new empty temporary folder: the file dialogs open in the last one used, and Mono's hangs
+    ''' A new empty temporary folder: the file dialogs open in the last one used, and Mono's dialog hangs
     ''' when a press comes while it still lists a large folder such as the temporary one.
     ''' </summary>
     Function NeuerOrdner() As String
