@@ -2,7 +2,7 @@ Option Strict On
 
 Public Class choose
 
-    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles new_button.Click
+    Private Sub new_button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles new_button.Click
         rechner.Show()
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
@@ -11,7 +11,7 @@ Public Class choose
     ''' <summary>
     ''' Also runs on Escape, since this is the form's CancelButton.
     ''' </summary>
-    Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles load_button.Click
+    Private Sub load_button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles load_button.Click
         ' Hidden first, because this TopMost dialog would otherwise cover the calculator while its
         ' load command runs.
         Me.Hide()

@@ -154,7 +154,7 @@ Public Class update
     End Sub
 
 
-    Private Sub Form1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
+    Private Sub update_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
         If e.Button = MouseButtons.Left Then
             Me.Capture = False
             Dim m As Message = Message.Create(Me.Handle, &HA1, CType(2, IntPtr), IntPtr.Zero)
