@@ -23,9 +23,7 @@ Public Class month
             ini.WertSchreiben("General", "AutoMonat", "True")
             ' MonthName follows the current culture, and thisMonth is fixed when the form is
             ' created.
-            Dim monat As String = MonthName(thisMonth, False)
-
-            Me.Monate.Text = monat
+            Me.Monate.Text = MonthName(thisMonth, False)
         Else
             ini.WertSchreiben("General", "AutoMonat", "False")
 
@@ -43,9 +41,7 @@ Public Class month
 
         If ini.WertLesen("General", "AutoMonat", "", 1024) = "True" Then
             autoMonat.Checked = True
-            Dim monat As String = MonthName(thisMonth, False)
-
-            Me.Monate.Text = monat
+            Me.Monate.Text = MonthName(thisMonth, False)
         End If
     End Sub
 

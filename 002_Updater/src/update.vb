@@ -12,11 +12,11 @@ Public Class update
 
 
     Private Sub DownloadFile(ByVal url As String)
-        AddHandler web.DownloadFileCompleted, New System.ComponentModel.AsyncCompletedEventHandler(AddressOf Downloadfile_complete)
-        AddHandler web.DownloadProgressChanged, New System.Net.DownloadProgressChangedEventHandler(AddressOf Downloadfile_progress)
+        AddHandler web.DownloadFileCompleted, AddressOf Downloadfile_complete
+        AddHandler web.DownloadProgressChanged, AddressOf Downloadfile_progress
 
         web.Proxy = Nothing
-        web.DownloadFileAsync(New System.Uri(url), Application.StartupPath.ToString + "\" + "Umrechner.exe")
+        web.DownloadFileAsync(New System.Uri(url), Application.StartupPath + "\" + "Umrechner.exe")
 
     End Sub
 
@@ -33,19 +33,11 @@ Public Class update
         versionsabfrage.Pfad = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + "\Umrechner\settings.ini"
         Dim pfad As String = Application.StartupPath + "\" + "Umrechner.exe"
         'Versionsinformationen abrufen
-        Dim ProductVersion As String
-        Dim w As Date
-
-
         Dim versionInfo As System.Diagnostics.FileVersionInfo = System.Diagnostics.FileVersionInfo.GetVersionInfo(pfad)
-        ProductVersion = versionInfo.ProductVersion
-
-        w = Date.Now
-
         'In Settings.ini einschreiben
 
-        versionsabfrage.WertSchreiben("General", "Version", ProductVersion)
-        versionsabfrage.WertSchreiben("Updaten", "LastUpdate", w.ToString)
+        versionsabfrage.WertSchreiben("General", "Version", versionInfo.ProductVersion)
+        versionsabfrage.WertSchreiben("Updaten", "LastUpdate", Date.Now.ToString)
         versionsabfrage.WertSchreiben("Updaten", "wert", "ja")
 
         detailausgabe.AppendText(vbCrLf + "Die aktualisierung ist abgeschlossen.")
@@ -77,7 +69,7 @@ Public Class update
 
 
         Dim pingSender As Ping = New Ping()
-        AddHandler pingSender.PingCompleted, New PingCompletedEventHandler(AddressOf Ping_Completed)
+        AddHandler pingSender.PingCompleted, AddressOf Ping_Completed
         pingSender.SendAsync(address, Timeout, Nothing)
     End Sub
 
